@@ -72,7 +72,7 @@ Partial Public Class vrghostbox
     Private plugsdir As String
     Private State As String
 
-    Private rndGenerator As Random
+    Private rndGenerator As New Random
 
     Private ToolTipMain As System.Windows.Forms.ToolTip
 
@@ -178,11 +178,11 @@ Partial Public Class vrghostbox
         StartupLoadTime("Launching Tooltip Service")
 
 
-        ToolTipMain.SetToolTip(Me.copybut, ResString(40580))
-        ToolTipMain.SetToolTip(Me.rec_btn, ResString(40610))
-        ToolTipMain.SetToolTip(Me.readbut, ResString(40515))
-        ToolTipMain.SetToolTip(Me.demon1, ResString(40549))
-        ToolTipMain.SetToolTip(Me.buttonB, ResString(40510))
+        ToolTip_main.SetToolTip(Me.copybut, ResString(40580))
+        ToolTip_main.SetToolTip(Me.rec_btn, ResString(40610))
+        ToolTip_main.SetToolTip(Me.readbut, ResString(40515))
+        ToolTip_main.SetToolTip(Me.demon1, ResString(40549))
+        ToolTip_main.SetToolTip(Me.buttonB, ResString(40510))
         vista = True
 
 
@@ -372,6 +372,43 @@ Partial Public Class vrghostbox
 
         loadbk = False
     End Sub
+
+    ''' <summary>
+    ''' Shows a startup step in the status label and writes it as one line to standard output.
+    ''' </summary>
+    Private Sub StartupLoadTime(ByVal text As String)
+        killnotice.Text = text
+        Console.WriteLine(text)
+    End Sub
+
+    Private Sub displayoff()
+        Panel2.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Loads the stored threading state that a first start writes.
+    ''' </summary>
+    Private Sub settingstate()
+        ThreadingSetting = My.Computer.Registry.GetValue(ResString(40002), "ThreadModel", Nothing)
+        doit = CBool(My.Computer.Registry.GetValue(ResString(40002), ResString(39996), Nothing))
+    End Sub
+
+    ''' <summary>
+    ''' Reports a launch argument or a start mode's name as a startup step.
+    ''' </summary>
+    Private Sub analyser(ByVal param As String)
+        StartupLoadTime(param)
+    End Sub
+
+    ''' <summary>
+    ''' The dated mode's check: True only when both read as dates and the current stamp is not
+    ''' later than the stored one. A missing or unreadable stored stamp fails.
+    ''' </summary>
+    Private Function ValidateRunStamp(ByVal stampText As String, ByVal storedStamp As String) As Boolean
+        Dim stamp, stored As Date
+        If Not Date.TryParse(stampText, stamp) OrElse Not Date.TryParse(storedStamp, stored) Then Return False
+        Return stamp <= stored
+    End Function
 
 End Class
 End Namespace
