@@ -342,12 +342,17 @@ Namespace ralravo
 
             ''' <summary>
             ''' Reads straight from input, so it must follow AlignToByte, which empties the bit
-            ''' buffer.
+            ''' buffer. A stream may return fewer bytes than asked, so it reads until count is met.
             ''' </summary>
             Friend Sub ReadBytes(ByVal buffer() As Byte, ByVal offset As Integer, ByVal count As Integer)
-                Dim bytesRead As Integer = input.Read(buffer, offset, count)
-                ' Position is in bits, hence the shift by 3.
-                Position += bytesRead << 3
+                While count > 0
+                    Dim bytesRead As Integer = input.Read(buffer, offset, count)
+                    If bytesRead <= 0 Then Throw New System.IO.EndOfStreamException()
+                    ' Position is in bits, hence the shift by 3.
+                    Position += bytesRead << 3
+                    offset += bytesRead
+                    count -= bytesRead
+                End While
             End Sub
         End Class
 
