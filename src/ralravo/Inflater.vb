@@ -69,7 +69,6 @@ Namespace ralravo
             End Function
 
             Private Function ReadBlockHeader() As Boolean
-                Dim storedLength As Integer
                 Dim literalCodes() As HuffmanCode, distanceCodes() As HuffmanCode
                 ' Once the block flagged as last is done, no further header is read and the data
                 ' ends.
@@ -81,8 +80,7 @@ Namespace ralravo
                 ' length, which is kept XORed with a fixed constant.
                 If blockType = 3 Then
                     bits.AlignToByte()
-                    storedLength = bits.ReadBits(16) Xor 45138
-                    storedRemaining = storedLength
+                    storedRemaining = bits.ReadBits(16) Xor 45138
                     trees = Nothing
                     ' Stored blocks have no end symbol, so blockEnded is set up front and
                     ' storedRemaining alone marks the end.
@@ -176,7 +174,7 @@ Namespace ralravo
                 Dim buffer(1023) As Byte
                 Dim skipped As Integer
                 While count > 0
-                    skipped = Read(buffer, 0, Math.Min(1024, count))
+                    skipped = Read(buffer, 0, Math.Min(buffer.Length, count))
                     If skipped <= 0 Then Exit While
                     count = count - skipped
                 End While
@@ -186,7 +184,7 @@ Namespace ralravo
             Public Sub SkipToEnd()
                 Dim buffer(1023) As Byte
                 Do
-                Loop While Read(buffer, 0, 1024) > 0
+                Loop While Read(buffer, 0, buffer.Length) > 0
             End Sub
 
             ''' <summary>
@@ -213,13 +211,12 @@ Namespace ralravo
             End Function
 
             Private Shared Function ReadDistance(ByVal reader As BitReader, ByVal tree As HuffmanTreeNode) As Integer
-                Dim baseDistance As Integer, extraBits As Integer, extra As Integer
+                Dim baseDistance As Integer, extraBits As Integer
                 Dim symbol As Integer = DecodeSymbol(reader, tree)
                 baseDistance = DeflateTables.DistanceBase(symbol)
                 extraBits = DeflateTables.DistanceExtraBits(symbol)
                 If extraBits <= 0 Then Return baseDistance
-                extra = reader.ReadBits(extraBits)
-                Return baseDistance + extra
+                Return baseDistance + reader.ReadBits(extraBits)
             End Function
 
             ''' <summary>
@@ -228,15 +225,14 @@ Namespace ralravo
             ''' </summary>
             Private Sub ReadDynamicTrees(ByVal reader As BitReader, ByRef literalCodes() As HuffmanCode, ByRef distanceCodes() As HuffmanCode)
                 Dim distanceCount As Integer, codeLengthCount As Integer
-                Dim order() As Integer, codeLengths() As Integer, lengths() As Integer
+                Dim codeLengths() As Integer, lengths() As Integer
                 Dim root As HuffmanTreeNode
                 Dim literalCount As Integer = reader.ReadBits(5) + 257
                 distanceCount = reader.ReadBits(5) + 1
                 codeLengthCount = reader.ReadBits(4) + 4
-                order = DeflateTables.CodeLengthOrder
                 codeLengths = New Integer(18) {}
                 For i As Integer = 0 To codeLengthCount - 1
-                    codeLengths(order(i)) = reader.ReadBits(3)
+                    codeLengths(DeflateTables.CodeLengthOrder(i)) = reader.ReadBits(3)
                 Next
                 root = DeflateTables.BuildTree(DeflateTables.CreateCodes(codeLengths))
                 ' Literal and distance lengths are read as one sequence, so a repeat run may cross
