@@ -203,11 +203,6 @@ Partial Public Class vrghostbox
             Environment.Exit(0)
         End If
 
-        Dim OutPutDIRINFO As New System.IO.FileInfo(Windows.Forms.Application.ExecutablePath)
-        Dim OutPutDIR As String = OutPutDIRINFO.DirectoryName
-
-        Dim curdir As String = Path.GetTempPath()
-
         Dim Ver As Version = Reflection.Assembly.GetExecutingAssembly.GetName.Version
 
 
@@ -236,7 +231,7 @@ Partial Public Class vrghostbox
         Language = My.Computer.Registry.GetValue(ResString(40002), ResString(40807), Nothing)
 
 
-        Dim dinfo As DirectoryInfo = Directory.CreateDirectory(LrMem & ResString(40734))
+        Directory.CreateDirectory(LrMem & ResString(40734))
 
         ' CreateDirectory does not fail when the folder already exists. Every file matching the
         ' pattern is deleted on each start.
@@ -268,8 +263,6 @@ Partial Public Class vrghostbox
         ' falls in 700..30700 ms. Later changes to switchstopper do not touch this interval.
         Timer1.Interval = 700 + rndGenerator.Next(0, switchstopper + 1)
         Timer1.Enabled = False
-        Dim OutPutDIRINFO2 As New System.IO.FileInfo(Windows.Forms.Application.ExecutablePath)
-        Dim OutPutDIR2 As String = OutPutDIRINFO2.DirectoryName
 
         storefolder = True
         StartupLoadTime(ResString(39120))
