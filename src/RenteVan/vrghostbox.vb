@@ -42,7 +42,7 @@ Partial Public Class vrghostbox
     Private rnd As Random
     Private oldFxHandle As Integer
     Private NewSearch As Boolean
-    Private serror As String
+    Private startTime As String
     Private grpdone As Boolean
     Private vista As Boolean
     Private FlashRito As Integer
@@ -65,10 +65,10 @@ Partial Public Class vrghostbox
 
     Private msgtimeout As Integer
     Private respectfulness As Integer
-    Private SweetOsama As Integer
+    Private storedVolume As Integer
     Private scanning As String
     Private Language As String
-    Private LrMem As String
+    Private documentsFolder As String
     Private plugsdir As String
     Private State As String
 
@@ -187,12 +187,12 @@ Partial Public Class vrghostbox
 
 
         Dim LaunchParams() As String
-        Dim i4 As Integer
+        Dim i As Integer
         ' launch params
         LaunchParams = System.Environment.GetCommandLineArgs()
         ' Index 0 is the executable path, so it also reaches analyser, lowercased like the rest.
-        For i4 = 0 To UBound(LaunchParams)
-            analyser(LaunchParams(i4).ToLower)
+        For i = 0 To UBound(LaunchParams)
+            analyser(LaunchParams(i).ToLower)
         Next
 
         ' Device -1 is the default output at 44100 Hz. Everything after this line assumes BASS is
@@ -220,38 +220,38 @@ Partial Public Class vrghostbox
         NewSearch = True
         msgtimeout = 55000
         respectfulness = 11000
-        LrMem = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        plugsdir = LrMem & "\jobconfig.xml"
+        documentsFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        plugsdir = documentsFolder & "\jobconfig.xml"
         SweetOsama2 = My.Computer.Registry.GetValue(ResString(40002), ResString(40822), Nothing)
 
 
-        serror = DateTime.Now.ToString
+        startTime = DateTime.Now.ToString
 
         My.Computer.Registry.SetValue(ResString(40002), ResString(40800), ResString(40803))
         Language = My.Computer.Registry.GetValue(ResString(40002), ResString(40807), Nothing)
 
 
-        Directory.CreateDirectory(LrMem & ResString(40734))
+        Directory.CreateDirectory(documentsFolder & ResString(40734))
 
         ' CreateDirectory does not fail when the folder already exists. Every file matching the
         ' pattern is deleted on each start.
-        Dim filePaths As String() = Directory.GetFiles(LrMem & ResString(40734), ResString(40709))
+        Dim filePaths As String() = Directory.GetFiles(documentsFolder & ResString(40734), ResString(40709))
         For Each filePath As String In filePaths
             File.Delete(filePath)
         Next
 
-        SweetOsama = My.Computer.Registry.GetValue(ResString(40002), ResString(40764), Nothing)
+        storedVolume = My.Computer.Registry.GetValue(ResString(40002), ResString(40764), Nothing)
         ' A missing value reads as 0, which gives the default volume of 15 and writes a stored
-        ' default. Any other value is clamped to 1..25 to match Volume4.MaxValue. For example, 40
+        ' default. Any other value is clamped to 1..Volume4.MaxValue (25). For example, 40
         ' becomes 25 and -3 becomes 1.
-        If SweetOsama = 0 Then
+        If storedVolume = 0 Then
             Volume4.Value = 15
             My.Computer.Registry.SetValue(ResString(40002), ResString(40764), ResString(40757))
         Else
-            If SweetOsama < 1 Then SweetOsama = 1
-            If SweetOsama > 25 Then SweetOsama = 25
+            If storedVolume < 1 Then storedVolume = 1
+            If storedVolume > Volume4.MaxValue Then storedVolume = Volume4.MaxValue
 
-            Volume4.Value = SweetOsama
+            Volume4.Value = storedVolume
         End If
 
         StartupLoadTime(ResString(40744))
@@ -285,13 +285,13 @@ Partial Public Class vrghostbox
 
         My.Computer.Registry.SetValue(ResString(40002), ResString(39113), ResString(39099))
 
-        Dim col As String
+        Dim argument As String
 
         ' The arguments are scanned again. If several arguments match, the last one wins for
         ' State, Volume4 and the other settings.
-        For i4 = 0 To UBound(LaunchParams)
-            col = LaunchParams(i4).ToLower
-            Select Case col
+        For i = 0 To UBound(LaunchParams)
+            argument = LaunchParams(i).ToLower
+            Select Case argument
                 Case ResString(39088)
                     MsgBox(ResString(39074))
                 Case ResString(39094)
